@@ -1,0 +1,8 @@
+Public Module Module1
+    <Autodesk.AutoCAD.Runtime.CommandMethodAttribute("startHere")> _
+    Public Sub StartHere()
+        ' Declared As Object, so ShowMessage binds late and needs Option Strict Off.
+        Dim [myClass] As Object = New MessageDisplay
+        [myClass].ShowMessage("Module working")
+    End Sub
+End Module
