@@ -4,14 +4,14 @@ Friend Class MessageDisplay
         MyBase.New()
         MsgBox("Class Initializing")
     End Sub
-    Private Sub Class_Terminate_Renamed()
+    Private Sub Class_Terminate()
         MsgBox("Class Terminating")
     End Sub
     ''' <summary>
     ''' The garbage collector calls this at an unpredictable time, not when StartHere returns.
     ''' </summary>
     Protected Overrides Sub Finalize()
-        Class_Terminate_Renamed()
+        Class_Terminate()
         MyBase.Finalize()
     End Sub
 
