@@ -2,7 +2,7 @@ Public Module Module1
     <Autodesk.AutoCAD.Runtime.CommandMethodAttribute("startHere")> _
     Public Sub StartHere()
         ' Declared As Object, so ShowMessage binds late and needs Option Strict Off.
-        Dim [myClass] As Object = New MessageDisplay
-        [myClass].ShowMessage("Module working")
+        Dim display As Object = New MessageDisplay
+        display.ShowMessage("Module working")
     End Sub
 End Module
